@@ -24,7 +24,7 @@ Public Class clsXMLBase
 
     End Sub
 
-    Public Shared Function ReadXMLFile(ByVal pPath As String, ByRef pData As Object, ByVal pDataType As Type, ByVal pSeriType() As System.Type) As Boolean
+    Public Shared Function ReadXMLFile(ByVal pPath As String, ByRef pData As Object, ByVal pDataType As Type, Optional ByVal pSeriType() As System.Type = Nothing) As Boolean
 
         ' シリアライズする
         Dim serializer As New XmlSerializer(pDataType)
