@@ -27,7 +27,7 @@ Public Class clsAffiliateDefList
 
             ' A definition matches when its key text is found inside the address; a Nothing
             ' address throws here.
-            If pUrl.IndexOf(pDef.KeyString) > 0 Then
+            If pUrl.IndexOf(pDef.KeyString) >= 0 Then
                 Return pDef
             End If
 

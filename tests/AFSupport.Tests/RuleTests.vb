@@ -26,6 +26,7 @@ Public Class RuleTests
         first.KeyString = "shop"
         defs.CreateNewDef().KeyString = "shop.example"
         Assert.Same(first, defs.GetAffiliateDef("http://shop.example/"))
+        Assert.Same(first, defs.GetAffiliateDef("shop.example/"))
         Assert.Null(defs.GetAffiliateDef("http://other.example/"))
     End Sub
 
