@@ -33,7 +33,7 @@ Public Class clsXMLBase
         Dim settings As New XmlReaderSettings With {.DtdProcessing = DtdProcessing.Ignore, .XmlResolver = Nothing}
 
 
-        If pPath.IndexOf("http://") >= 0 Then
+        If pPath.IndexOf("http://") >= 0 OrElse pPath.IndexOf("https://") >= 0 Then
             Dim u As New Uri(pPath)
             Dim req As WebRequest = WebRequest.Create(u)
 

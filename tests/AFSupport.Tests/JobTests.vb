@@ -88,6 +88,7 @@ Public Class JobTests
     Public Sub J2_AHostThatDoesNotAnswerFailsTheRead()
         Dim data As clsAffiliateDefList = Nothing
         Assert.False(clsXMLBase.ReadXMLFile("http://127.0.0.1:" & FreePort() & "/AFData.xml", data, GetType(clsAffiliateDefList)))
+        Assert.False(clsXMLBase.ReadXMLFile("https://127.0.0.1:" & FreePort() & "/AFData.xml", data, GetType(clsAffiliateDefList)))
     End Sub
 
     <Fact>
