@@ -321,12 +321,33 @@ Public Class clsUserInfo
             mstrSiteInfo = value
         End Set
     End Property
+    ''' <summary>
+    ''' userinfo.xml keeps the password only as ProtectedPassword; a file that still holds it in
+    ''' plain text is read as before.
+    ''' </summary>
     Public Property Password() As String
         Get
             Return mstrPassword
         End Get
         Set(ByVal value As String)
             mstrPassword = value
+        End Set
+    End Property
+    Public Function ShouldSerializePassword() As Boolean
+        Return False
+    End Function
+    ''' <summary>
+    ''' The password encrypted for the current Windows user (DPAPI), in Base64.
+    ''' </summary>
+    Public Property ProtectedPassword() As String
+        Get
+            If IsNothing(mstrPassword) Then Return Nothing
+            Return Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect( _
+                System.Text.Encoding.UTF8.GetBytes(mstrPassword), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+        End Get
+        Set(ByVal value As String)
+            mstrPassword = System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect( _
+                Convert.FromBase64String(value), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
         End Set
     End Property
     Public Property PV() As Integer

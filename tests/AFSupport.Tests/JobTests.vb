@@ -101,9 +101,12 @@ Public Class JobTests
             f.cmbUserType.SelectedIndex = 1
             f.cmbProf.SelectedIndex = 12
             f.txtUserName1.Text = "山田"
+            f.txtPassword.Text = "pw1234"
             f.btnUpdate.PerformClick()
         End Using
+        Assert.DoesNotContain("pw1234", File.ReadAllText(g_UserInfoXmlPath))
         Dim ui As clsUserInfo = Saved()
+        Assert.Equal("pw1234", ui.Password)
         Assert.Equal({1, 13, 1980, 1, 1}, {ui.UserType, ui.Pref_No, ui.Birth_Year, ui.Birth_Month, ui.Birth_Day})
         Assert.Equal({"東京都", "山田"}, {ui.Pref_Name, ui.LastName})
     End Sub
