@@ -16,6 +16,7 @@ Public Class frmMain
     Dim TextDic As Dictionary(Of String, String)
     Dim ComboDic As Dictionary(Of String, String)
     Dim RadioDic As Dictionary(Of String, Integer)
+    Dim RadioValue As Object
     Try
       clsSHDoc.GetIEHandleAndURL(pDic)
       TextDic = New Dictionary(Of String, String)
@@ -41,9 +42,10 @@ Public Class frmMain
               ComboDic.Add(itm.FieldName, CStr(g_clsUI.GetData(itm.DataProperty)))
             Next
             For Each itm As clsAffiliateDef.InputInfo In pclsAD.PersonRadioData
-              ' The stored value must convert to Integer, or the cast throws and ends the loop the
-              ' same way.
-              RadioDic.Add(itm.FieldName, CInt(g_clsUI.GetData(itm.DataProperty)))
+              ' A stored value that does not convert to Integer is skipped, so the other fields and
+              ' windows are still filled.
+              RadioValue = g_clsUI.GetData(itm.DataProperty)
+              If IsNothing(RadioValue) OrElse IsNumeric(RadioValue) Then RadioDic.Add(itm.FieldName, CInt(RadioValue))
             Next
           Else
             ' 法人の場合
@@ -54,20 +56,21 @@ Public Class frmMain
               ComboDic.Add(itm.FieldName, CStr(g_clsUI.GetData(itm.DataProperty)))
             Next
             For Each itm As clsAffiliateDef.InputInfo In pclsAD.CompanyRadioData
-              RadioDic.Add(itm.FieldName, CInt(g_clsUI.GetData(itm.DataProperty)))
+              RadioValue = g_clsUI.GetData(itm.DataProperty)
+              If IsNothing(RadioValue) OrElse IsNumeric(RadioValue) Then RadioDic.Add(itm.FieldName, CInt(RadioValue))
             Next
           End If
           ' 共通部分
           For Each itm As clsAffiliateDef.InputInfo In pclsAD.CommonTextData
-            ' A field name already added from the person or company list makes Add throw; the
-            ' Catch then ends the loop, so later windows stay unfilled.
-            TextDic.Add(itm.FieldName, CStr(g_clsUI.GetData(itm.DataProperty)))
+            ' A field name already set from the person or company list takes the common value.
+            TextDic(itm.FieldName) = CStr(g_clsUI.GetData(itm.DataProperty))
           Next
           For Each itm As clsAffiliateDef.InputInfo In pclsAD.CommonComboData
-            ComboDic.Add(itm.FieldName, CStr(g_clsUI.GetData(itm.DataProperty)))
+            ComboDic(itm.FieldName) = CStr(g_clsUI.GetData(itm.DataProperty))
           Next
           For Each itm As clsAffiliateDef.InputInfo In pclsAD.CommonRadioData
-            RadioDic.Add(itm.FieldName, CInt(g_clsUI.GetData(itm.DataProperty)))
+            RadioValue = g_clsUI.GetData(itm.DataProperty)
+            If IsNothing(RadioValue) OrElse IsNumeric(RadioValue) Then RadioDic(itm.FieldName) = CInt(RadioValue)
           Next
           ' Keys(i) and Values(i) take the same entry, so each window gets the fields of the site
           ' its URL matched.

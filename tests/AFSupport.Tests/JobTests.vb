@@ -153,6 +153,9 @@ Public Class JobTests
             .SetCompanyRadioData("sex", "Zero")
             .SetCommonTextData("info", "SiteInfo")
             .SetCommonComboData("pref", "Pref_NoFix")
+            ' A name in both the person and the common list, and a radio value that is no number.
+            .SetPersonComboData("pref", "Pref_NoFix")
+            .SetCommonRadioData("country", "JP")
         End With
         g_AffiDefXmlPath = WriteDefs(defs)
         g_clsUI = New clsUserInfo With {.LastName = "山田", .FirstName = "太郎", .CompanyName = "山田商事", .Sex = 1, .Pref_No = 7, .SiteInfo = "紹介"}
