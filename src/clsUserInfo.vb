@@ -670,7 +670,7 @@ Public Class clsUserInfo
 
     Public ReadOnly Property SiteURLWithoutHTTP() As String
         Get
-            Return mstrSiteURL.Replace("http://", "")
+            Return If(mstrSiteURL, "").Replace("http://", "")
         End Get
     End Property
 
