@@ -101,7 +101,11 @@ Public Class frmMain
         Exit Sub
       End If
       If IsNothing(g_clsUI) = True Then
-        clsXMLBase.ReadXMLFile(g_UserInfoXmlPath, g_clsUI, GetType(clsUserInfo))
+        Try
+          clsXMLBase.ReadXMLFile(g_UserInfoXmlPath, g_clsUI, GetType(clsUserInfo))
+        Catch ex As Exception
+          ' A file that cannot be read is registered anew below, as on the first start.
+        End Try
       End If
       ' ユーザ情報の登録が行われていない場合はユーザ情報の登録を行う
       If IsNothing(g_clsUI) = True Then

@@ -15,6 +15,7 @@ Public Class frmUserInfo
             ' Reached only when the write did not throw; otherwise the form stays open.
             Close()
         Catch ex As Exception
+            MessageBox.Show("ユーザ情報の保存に失敗しました。")
         End Try
 
     End Sub
@@ -38,6 +39,9 @@ Public Class frmUserInfo
             End If
 
         Catch ex As Exception
+            ' A saved file that cannot be read leaves the form on the defaults.
+            MessageBox.Show("ユーザ情報の読込みに失敗しました。")
+            setInitComboIndex()
         End Try
     End Sub
 
