@@ -63,7 +63,7 @@ Public Class JobTests
     End Function
 
     <Fact>
-    Public Sub J1_StartListsTheSitesThatTheHostServes()
+    Public Sub StartListsTheSitesThatTheHostServes()
         Dim body As Byte() = File.ReadAllBytes(WriteTwoSites())
         Dim url As String = "http://127.0.0.1:" & FreePort() & "/"
         Using listener As New HttpListener
@@ -85,14 +85,14 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J2_AHostThatDoesNotAnswerFailsTheRead()
+    Public Sub AHostThatDoesNotAnswerFailsTheRead()
         Dim data As clsAffiliateDefList = Nothing
         Assert.False(clsXMLBase.ReadXMLFile("http://127.0.0.1:" & FreePort() & "/AFData.xml", data, GetType(clsAffiliateDefList)))
         Assert.False(clsXMLBase.ReadXMLFile("https://127.0.0.1:" & FreePort() & "/AFData.xml", data, GetType(clsAffiliateDefList)))
     End Sub
 
     <Fact>
-    Public Sub J3_FirstRegistrationStartsFromTheDefaultsAndSavesTheForm()
+    Public Sub FirstRegistrationStartsFromTheDefaultsAndSavesTheForm()
         Using f As New frmUserInfo
             f.Show()
             Assert.Equal({"1980", "1", "1", "個人", "男性", "普通", "北海道"},
@@ -112,7 +112,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J4_EditShowsTheSavedProfileAndSavesTheChange()
+    Public Sub EditShowsTheSavedProfileAndSavesTheChange()
         Directory.CreateDirectory(Path.GetDirectoryName(g_UserInfoXmlPath))
         clsXMLBase.OutputXMLFile(g_UserInfoXmlPath, New clsUserInfo With {.UserType = 1, .LastName = "山田", .Pref_Name = "沖縄県",
                                  .Pref_No = 47, .Birth_Year = 1975, .PV = 50}, GetType(clsUserInfo), Nothing)
@@ -128,7 +128,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J5_HPOpensTheChosenSiteInANewBrowserWindow()
+    Public Sub HPOpensTheChosenSiteInANewBrowserWindow()
         g_AffiDefXmlPath = WriteTwoSites()
         g_clsUI = New clsUserInfo
         Using f As New frmMain
@@ -140,7 +140,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J6_FillGivesTheOpenPageThePersonOrTheCompanyValues()
+    Public Sub FillGivesTheOpenPageThePersonOrTheCompanyValues()
         Dim url As String = Page("signup.html", "<input name='name'><select name='pref'></select><textarea name='info'></textarea>" &
                                  "<input type='radio' name='sex'><input type='radio' name='sex'>")
         Dim defs As New clsAffiliateDefList
