@@ -39,7 +39,6 @@ Public Class clsXMLBase
 
             Try
                 Dim res As WebResponse = req.GetResponse()
-                Dim stream As Stream = res.GetResponseStream()
                 Using sr As New StreamReader(res.GetResponseStream(), Encoding.UTF8)
                     Using xr As XmlReader = XmlReader.Create(sr, settings)
                         pData = serializer.Deserialize(xr)
