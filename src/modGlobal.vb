@@ -1,6 +1,6 @@
 Imports System.IO
 
-Module modGrobal
+Module modGlobal
     ''' <summary>
     ''' Built from the roaming AppData folder plus a product-named subfolder, so each Windows user
     ''' has their own file.
