@@ -34,7 +34,7 @@ Public Class clsUserInfo
     Private mstrKouzaNo As String
     Private mstrKouzaName As String
     Private mstrKouzaKana As String
-    Private mstrLogingID As String
+    Private mstrLoginID As String
     Private mstrSiteName As String
     Private mstrSiteKana As String
     Private mstrSiteURL As String
@@ -97,10 +97,10 @@ Public Class clsUserInfo
 
     Public Property LoginID() As String
         Get
-            Return mstrLogingID
+            Return mstrLoginID
         End Get
         Set(ByVal value As String)
-            mstrLogingID = value
+            mstrLoginID = value
         End Set
     End Property
 
