@@ -66,11 +66,11 @@ Partial Class frmUserInfo
         Me.txtZip1 = New System.Windows.Forms.TextBox
         Me.Label13 = New System.Windows.Forms.Label
         Me.Label12 = New System.Windows.Forms.Label
-        Me.cmbBarth_Day = New System.Windows.Forms.ComboBox
+        Me.cmbBirth_Day = New System.Windows.Forms.ComboBox
         Me.Label11 = New System.Windows.Forms.Label
-        Me.cmbBarth_Month = New System.Windows.Forms.ComboBox
+        Me.cmbBirth_Month = New System.Windows.Forms.ComboBox
         Me.Label10 = New System.Windows.Forms.Label
-        Me.cmbBarth_Year = New System.Windows.Forms.ComboBox
+        Me.cmbBirth_Year = New System.Windows.Forms.ComboBox
         Me.Label9 = New System.Windows.Forms.Label
         Me.cmbSex = New System.Windows.Forms.ComboBox
         Me.Label8 = New System.Windows.Forms.Label
@@ -297,11 +297,11 @@ Partial Class frmUserInfo
         Me.tpgPerson.Controls.Add(Me.txtZip1)
         Me.tpgPerson.Controls.Add(Me.Label13)
         Me.tpgPerson.Controls.Add(Me.Label12)
-        Me.tpgPerson.Controls.Add(Me.cmbBarth_Day)
+        Me.tpgPerson.Controls.Add(Me.cmbBirth_Day)
         Me.tpgPerson.Controls.Add(Me.Label11)
-        Me.tpgPerson.Controls.Add(Me.cmbBarth_Month)
+        Me.tpgPerson.Controls.Add(Me.cmbBirth_Month)
         Me.tpgPerson.Controls.Add(Me.Label10)
-        Me.tpgPerson.Controls.Add(Me.cmbBarth_Year)
+        Me.tpgPerson.Controls.Add(Me.cmbBirth_Year)
         Me.tpgPerson.Controls.Add(Me.Label9)
         Me.tpgPerson.Controls.Add(Me.cmbSex)
         Me.tpgPerson.Controls.Add(Me.Label8)
@@ -532,13 +532,13 @@ Partial Class frmUserInfo
         Me.Label12.TabIndex = 16
         Me.Label12.Text = "日"
         '
-        'cmbBarth_Day
+        'cmbBirth_Day
         '
-        Me.cmbBarth_Day.FormattingEnabled = True
-        Me.cmbBarth_Day.Location = New System.Drawing.Point(305, 166)
-        Me.cmbBarth_Day.Name = "cmbBarth_Day"
-        Me.cmbBarth_Day.Size = New System.Drawing.Size(40, 21)
-        Me.cmbBarth_Day.TabIndex = 10
+        Me.cmbBirth_Day.FormattingEnabled = True
+        Me.cmbBirth_Day.Location = New System.Drawing.Point(305, 166)
+        Me.cmbBirth_Day.Name = "cmbBirth_Day"
+        Me.cmbBirth_Day.Size = New System.Drawing.Size(40, 21)
+        Me.cmbBirth_Day.TabIndex = 10
         '
         'Label11
         '
@@ -549,13 +549,13 @@ Partial Class frmUserInfo
         Me.Label11.TabIndex = 14
         Me.Label11.Text = "月"
         '
-        'cmbBarth_Month
+        'cmbBirth_Month
         '
-        Me.cmbBarth_Month.FormattingEnabled = True
-        Me.cmbBarth_Month.Location = New System.Drawing.Point(232, 166)
-        Me.cmbBarth_Month.Name = "cmbBarth_Month"
-        Me.cmbBarth_Month.Size = New System.Drawing.Size(40, 21)
-        Me.cmbBarth_Month.TabIndex = 9
+        Me.cmbBirth_Month.FormattingEnabled = True
+        Me.cmbBirth_Month.Location = New System.Drawing.Point(232, 166)
+        Me.cmbBirth_Month.Name = "cmbBirth_Month"
+        Me.cmbBirth_Month.Size = New System.Drawing.Size(40, 21)
+        Me.cmbBirth_Month.TabIndex = 9
         '
         'Label10
         '
@@ -566,13 +566,13 @@ Partial Class frmUserInfo
         Me.Label10.TabIndex = 12
         Me.Label10.Text = "年"
         '
-        'cmbBarth_Year
+        'cmbBirth_Year
         '
-        Me.cmbBarth_Year.FormattingEnabled = True
-        Me.cmbBarth_Year.Location = New System.Drawing.Point(134, 166)
-        Me.cmbBarth_Year.Name = "cmbBarth_Year"
-        Me.cmbBarth_Year.Size = New System.Drawing.Size(63, 21)
-        Me.cmbBarth_Year.TabIndex = 8
+        Me.cmbBirth_Year.FormattingEnabled = True
+        Me.cmbBirth_Year.Location = New System.Drawing.Point(134, 166)
+        Me.cmbBirth_Year.Name = "cmbBirth_Year"
+        Me.cmbBirth_Year.Size = New System.Drawing.Size(63, 21)
+        Me.cmbBirth_Year.TabIndex = 8
         '
         'Label9
         '
@@ -866,11 +866,11 @@ Partial Class frmUserInfo
     Friend WithEvents txtUserName2 As System.Windows.Forms.TextBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents cmbBarth_Day As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbBirth_Day As System.Windows.Forms.ComboBox
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents cmbBarth_Month As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbBirth_Month As System.Windows.Forms.ComboBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents cmbBarth_Year As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbBirth_Year As System.Windows.Forms.ComboBox
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents cmbSex As System.Windows.Forms.ComboBox
     Friend WithEvents txtAddress3 As System.Windows.Forms.TextBox

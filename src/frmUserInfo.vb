@@ -88,7 +88,7 @@ Public Class frmUserInfo
         Dim i As Integer = 1900
         ' Adds 1900 through 2009 inclusive, 110 items.
         While i <= 2009
-            Me.cmbBarth_Year.Items.Add(i)
+            Me.cmbBirth_Year.Items.Add(i)
             i += 1
         End While
     End Sub
@@ -96,7 +96,7 @@ Public Class frmUserInfo
     Private Sub SetBirthMonthComboItem()
         Dim i As Integer = 1
         While i <= 12
-            Me.cmbBarth_Month.Items.Add(i)
+            Me.cmbBirth_Month.Items.Add(i)
             i += 1
         End While
     End Sub
@@ -104,7 +104,7 @@ Public Class frmUserInfo
     Private Sub SetBirthDayComboItem()
         Dim i As Integer = 1
         While i <= 31
-            Me.cmbBarth_Day.Items.Add(i)
+            Me.cmbBirth_Day.Items.Add(i)
             i += 1
         End While
     End Sub
@@ -136,9 +136,9 @@ Public Class frmUserInfo
     Private Sub setInitComboIndex()
         With Me
             ' Year items start at 1900, so index 80 selects 1980.
-            .cmbBarth_Year.SelectedIndex = 80
-            .cmbBarth_Month.SelectedIndex = 0
-            .cmbBarth_Day.SelectedIndex = 0
+            .cmbBirth_Year.SelectedIndex = 80
+            .cmbBirth_Month.SelectedIndex = 0
+            .cmbBirth_Day.SelectedIndex = 0
 
             .cmbKouzaType.SelectedIndex = 0
             .cmbSex.SelectedIndex = 0
@@ -172,9 +172,9 @@ Public Class frmUserInfo
                 .Mail = Me.txtMail.Text
                 .Sex = Me.cmbSex.SelectedIndex
 
-                .Birth_Year = Me.cmbBarth_Year.Text
-                .Birth_Month = Me.cmbBarth_Month.Text
-                .Birth_Day = Me.cmbBarth_Day.Text
+                .Birth_Year = Me.cmbBirth_Year.Text
+                .Birth_Month = Me.cmbBirth_Month.Text
+                .Birth_Day = Me.cmbBirth_Day.Text
 
                 .Zip1 = Me.txtZip1.Text
                 .Zip2 = Me.txtZip2.Text
@@ -233,9 +233,9 @@ Public Class frmUserInfo
 
                 ' Birth fields round-trip as text, so a value typed outside the list is still
                 ' shown.
-                Me.cmbBarth_Year.Text = .Birth_Year
-                Me.cmbBarth_Month.Text = .Birth_Month
-                Me.cmbBarth_Day.Text = .Birth_Day
+                Me.cmbBirth_Year.Text = .Birth_Year
+                Me.cmbBirth_Month.Text = .Birth_Month
+                Me.cmbBirth_Day.Text = .Birth_Day
 
                 Me.txtZip1.Text = .Zip1
                 Me.txtZip2.Text = .Zip2

@@ -96,7 +96,7 @@ Public Class JobTests
         Using f As New frmUserInfo
             f.Show()
             Assert.Equal({"1980", "1", "1", "個人", "男性", "普通", "北海道"},
-                         {f.cmbBarth_Year.Text, f.cmbBarth_Month.Text, f.cmbBarth_Day.Text, f.cmbUserType.Text,
+                         {f.cmbBirth_Year.Text, f.cmbBirth_Month.Text, f.cmbBirth_Day.Text, f.cmbUserType.Text,
                           f.cmbSex.Text, f.cmbKouzaType.Text, f.cmbProf.Text})
             f.cmbUserType.SelectedIndex = 1
             f.cmbProf.SelectedIndex = 12
@@ -119,7 +119,7 @@ Public Class JobTests
         Using f As New frmUserInfo
             f.Show()
             Assert.Equal({"法人", "山田", "沖縄県", "1975", "50"},
-                         {f.cmbUserType.Text, f.txtUserName1.Text, f.cmbProf.Text, f.cmbBarth_Year.Text, f.numAccessNum.Text})
+                         {f.cmbUserType.Text, f.txtUserName1.Text, f.cmbProf.Text, f.cmbBirth_Year.Text, f.numAccessNum.Text})
             f.txtUserName1.Text = "田中"
             f.btnUpdate.PerformClick()
         End Using
