@@ -59,7 +59,7 @@ Partial Class frmUserInfo
         Me.Label17 = New System.Windows.Forms.Label
         Me.txtAddress1 = New System.Windows.Forms.TextBox
         Me.Label16 = New System.Windows.Forms.Label
-        Me.cmbProf = New System.Windows.Forms.ComboBox
+        Me.cmbPref = New System.Windows.Forms.ComboBox
         Me.Label15 = New System.Windows.Forms.Label
         Me.txtZip2 = New System.Windows.Forms.TextBox
         Me.Label14 = New System.Windows.Forms.Label
@@ -290,7 +290,7 @@ Partial Class frmUserInfo
         Me.tpgPerson.Controls.Add(Me.Label17)
         Me.tpgPerson.Controls.Add(Me.txtAddress1)
         Me.tpgPerson.Controls.Add(Me.Label16)
-        Me.tpgPerson.Controls.Add(Me.cmbProf)
+        Me.tpgPerson.Controls.Add(Me.cmbPref)
         Me.tpgPerson.Controls.Add(Me.Label15)
         Me.tpgPerson.Controls.Add(Me.txtZip2)
         Me.tpgPerson.Controls.Add(Me.Label14)
@@ -472,13 +472,13 @@ Partial Class frmUserInfo
         Me.Label16.TabIndex = 23
         Me.Label16.Text = "市区町村"
         '
-        'cmbProf
+        'cmbPref
         '
-        Me.cmbProf.FormattingEnabled = True
-        Me.cmbProf.Location = New System.Drawing.Point(134, 219)
-        Me.cmbProf.Name = "cmbProf"
-        Me.cmbProf.Size = New System.Drawing.Size(118, 21)
-        Me.cmbProf.TabIndex = 13
+        Me.cmbPref.FormattingEnabled = True
+        Me.cmbPref.Location = New System.Drawing.Point(134, 219)
+        Me.cmbPref.Name = "cmbPref"
+        Me.cmbPref.Size = New System.Drawing.Size(118, 21)
+        Me.cmbPref.TabIndex = 13
         '
         'Label15
         '
@@ -877,7 +877,7 @@ Partial Class frmUserInfo
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents txtAddress1 As System.Windows.Forms.TextBox
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents cmbProf As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPref As System.Windows.Forms.ComboBox
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents txtZip2 As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label

@@ -79,7 +79,7 @@ Public Class frmUserInfo
             SetBirthDayComboItem()
             setSexComboItem()
             setKouzaTypeComboItem()
-            setProfComboItem()
+            setPrefComboItem()
         Catch ex As Exception
 
         End Try
@@ -127,9 +127,9 @@ Public Class frmUserInfo
         Me.cmbKouzaType.Items.Add("当座")
     End Sub
 
-    Private Sub setProfComboItem()
-        For Each prefName As String In PROF
-            Me.cmbProf.Items.Add(prefName)
+    Private Sub setPrefComboItem()
+        For Each prefName As String In PREF
+            Me.cmbPref.Items.Add(prefName)
         Next
     End Sub
 
@@ -143,7 +143,7 @@ Public Class frmUserInfo
             .cmbKouzaType.SelectedIndex = 0
             .cmbSex.SelectedIndex = 0
             .cmbUserType.SelectedIndex = 0
-            .cmbProf.SelectedIndex = 0
+            .cmbPref.SelectedIndex = 0
         End With
     End Sub
 
@@ -178,10 +178,10 @@ Public Class frmUserInfo
 
                 .Zip1 = Me.txtZip1.Text
                 .Zip2 = Me.txtZip2.Text
-                .Pref_Name = Me.cmbProf.Text
-                ' The number is the 1-based position in PROF, e.g. the first entry gives 1.
+                .Pref_Name = Me.cmbPref.Text
+                ' The number is the 1-based position in PREF, e.g. the first entry gives 1.
                 ' With nothing selected, SelectedIndex is -1 and this stores 0.
-                .Pref_No = Me.cmbProf.SelectedIndex + 1
+                .Pref_No = Me.cmbPref.SelectedIndex + 1
                 .Address1 = Me.txtAddress1.Text
                 .Address2 = Me.txtAddress2.Text
                 .Address3 = Me.txtAddress3.Text
@@ -240,7 +240,7 @@ Public Class frmUserInfo
                 Me.txtZip1.Text = .Zip1
                 Me.txtZip2.Text = .Zip2
                 ' The prefecture is restored by name; Pref_No is not read back.
-                Me.cmbProf.Text = .Pref_Name
+                Me.cmbPref.Text = .Pref_Name
 
                 Me.txtAddress1.Text = .Address1
                 Me.txtAddress2.Text = .Address2

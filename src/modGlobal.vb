@@ -29,7 +29,7 @@ Module modGlobal
     ''' <summary>
     ''' The prefectures in the order of their JIS codes, so the position plus one is the code.
     ''' </summary>
-    Public PROF() As String = { _
+    Public PREF() As String = { _
         "北海道", "青森県", "岩手県", "宮城県", "秋田県", "山形県", "福島県", _
         "茨城県", "栃木県", "群馬県", "埼玉県", "千葉県", "東京都", "神奈川県", _
         "新潟県", "富山県", "石川県", "福井県", "山梨県", "長野県", "岐阜県", _

@@ -97,9 +97,9 @@ Public Class JobTests
             f.Show()
             Assert.Equal({"1980", "1", "1", "個人", "男性", "普通", "北海道"},
                          {f.cmbBirth_Year.Text, f.cmbBirth_Month.Text, f.cmbBirth_Day.Text, f.cmbUserType.Text,
-                          f.cmbSex.Text, f.cmbKouzaType.Text, f.cmbProf.Text})
+                          f.cmbSex.Text, f.cmbKouzaType.Text, f.cmbPref.Text})
             f.cmbUserType.SelectedIndex = 1
-            f.cmbProf.SelectedIndex = 12
+            f.cmbPref.SelectedIndex = 12
             f.txtUserName1.Text = "山田"
             f.txtPassword.Text = "pw1234"
             f.btnUpdate.PerformClick()
@@ -119,7 +119,7 @@ Public Class JobTests
         Using f As New frmUserInfo
             f.Show()
             Assert.Equal({"法人", "山田", "沖縄県", "1975", "50"},
-                         {f.cmbUserType.Text, f.txtUserName1.Text, f.cmbProf.Text, f.cmbBirth_Year.Text, f.numAccessNum.Text})
+                         {f.cmbUserType.Text, f.txtUserName1.Text, f.cmbPref.Text, f.cmbBirth_Year.Text, f.numAccessNum.Text})
             f.txtUserName1.Text = "田中"
             f.btnUpdate.PerformClick()
         End Using
