@@ -12,16 +12,16 @@ Public Class clsAffiliateDef
     Private mstrSiteName As String
     Private mstrSiteURL As String
 
-    Private mdicPersonTextData As New List(Of InputInfo)
-    Private mdicPersonComboData As New List(Of InputInfo)
-    Private mdicPersonRadioData As New List(Of InputInfo)
-    Private mdicCompanyTextData As New List(Of InputInfo)
-    Private mdicCompanyComboData As New List(Of InputInfo)
-    Private mdicCompanyRadioData As New List(Of InputInfo)
+    Private mlstPersonTextData As New List(Of InputInfo)
+    Private mlstPersonComboData As New List(Of InputInfo)
+    Private mlstPersonRadioData As New List(Of InputInfo)
+    Private mlstCompanyTextData As New List(Of InputInfo)
+    Private mlstCompanyComboData As New List(Of InputInfo)
+    Private mlstCompanyRadioData As New List(Of InputInfo)
 
-    Private mdicCommonTextData As New List(Of InputInfo)
-    Private mdicCommonComboData As New List(Of InputInfo)
-    Private mdicCommonRadioData As New List(Of InputInfo)
+    Private mlstCommonTextData As New List(Of InputInfo)
+    Private mlstCommonComboData As New List(Of InputInfo)
+    Private mlstCommonRadioData As New List(Of InputInfo)
 
 
 #Region "data set"
@@ -38,7 +38,7 @@ Public Class clsAffiliateDef
         Info.FieldName = pName
         Info.DataProperty = pProperty
 
-        mdicPersonTextData.Add(Info)
+        mlstPersonTextData.Add(Info)
     End Sub
 
     Public Sub SetPersonComboData(ByVal pName As String, ByVal pProperty As String)
@@ -47,7 +47,7 @@ Public Class clsAffiliateDef
         Info.FieldName = pName
         Info.DataProperty = pProperty
 
-        mdicPersonComboData.Add(Info)
+        mlstPersonComboData.Add(Info)
     End Sub
 
     Public Sub SetPersonRadioData(ByVal pName As String, ByVal pProperty As String)
@@ -56,7 +56,7 @@ Public Class clsAffiliateDef
         Info.FieldName = pName
         Info.DataProperty = pProperty
 
-        mdicPersonRadioData.Add(Info)
+        mlstPersonRadioData.Add(Info)
     End Sub
 
     Public Sub SetCompanyTextData(ByVal pName As String, ByVal pProperty As String)
@@ -65,7 +65,7 @@ Public Class clsAffiliateDef
         Info.FieldName = pName
         Info.DataProperty = pProperty
 
-        mdicCompanyTextData.Add(Info)
+        mlstCompanyTextData.Add(Info)
     End Sub
 
     Public Sub SetCompanyComboData(ByVal pName As String, ByVal pProperty As String)
@@ -74,7 +74,7 @@ Public Class clsAffiliateDef
         Info.FieldName = pName
         Info.DataProperty = pProperty
 
-        mdicCompanyComboData.Add(Info)
+        mlstCompanyComboData.Add(Info)
     End Sub
 
     Public Sub SetCompanyRadioData(ByVal pName As String, ByVal pProperty As String)
@@ -83,7 +83,7 @@ Public Class clsAffiliateDef
         Info.FieldName = pName
         Info.DataProperty = pProperty
 
-        mdicCompanyRadioData.Add(Info)
+        mlstCompanyRadioData.Add(Info)
     End Sub
 
     Public Sub SetCommonTextData(ByVal pName As String, ByVal pProperty As String)
@@ -92,7 +92,7 @@ Public Class clsAffiliateDef
         Info.FieldName = pName
         Info.DataProperty = pProperty
 
-        mdicCommonTextData.Add(Info)
+        mlstCommonTextData.Add(Info)
     End Sub
 
     Public Sub SetCommonComboData(ByVal pName As String, ByVal pProperty As String)
@@ -101,7 +101,7 @@ Public Class clsAffiliateDef
         Info.FieldName = pName
         Info.DataProperty = pProperty
 
-        mdicCommonComboData.Add(Info)
+        mlstCommonComboData.Add(Info)
     End Sub
 
     Public Sub SetCommonRadioData(ByVal pName As String, ByVal pProperty As String)
@@ -110,7 +110,7 @@ Public Class clsAffiliateDef
         Info.FieldName = pName
         Info.DataProperty = pProperty
 
-        mdicCommonRadioData.Add(Info)
+        mlstCommonRadioData.Add(Info)
     End Sub
 
 
@@ -154,28 +154,28 @@ Public Class clsAffiliateDef
     ''' </summary>
     Public Property PersonTextData() As List(Of InputInfo)
         Get
-            Return mdicPersonTextData
+            Return mlstPersonTextData
         End Get
         Set(ByVal value As List(Of InputInfo))
-            mdicPersonTextData = value
+            mlstPersonTextData = value
         End Set
     End Property
 
     Public Property PersonComboData() As List(Of InputInfo)
         Get
-            Return mdicPersonComboData
+            Return mlstPersonComboData
         End Get
         Set(ByVal value As List(Of InputInfo))
-            mdicPersonComboData = value
+            mlstPersonComboData = value
         End Set
     End Property
 
     Public Property PersonRadioData() As List(Of InputInfo)
         Get
-            Return mdicPersonRadioData
+            Return mlstPersonRadioData
         End Get
         Set(ByVal value As List(Of InputInfo))
-            mdicPersonRadioData = value
+            mlstPersonRadioData = value
         End Set
     End Property
 #End Region
@@ -183,28 +183,28 @@ Public Class clsAffiliateDef
 #Region "company"
     Public Property CompanyTextData() As List(Of InputInfo)
         Get
-            Return mdicCompanyTextData
+            Return mlstCompanyTextData
         End Get
         Set(ByVal value As List(Of InputInfo))
-            mdicCompanyTextData = value
+            mlstCompanyTextData = value
         End Set
     End Property
 
     Public Property CompanyComboData() As List(Of InputInfo)
         Get
-            Return mdicCompanyComboData
+            Return mlstCompanyComboData
         End Get
         Set(ByVal value As List(Of InputInfo))
-            mdicCompanyComboData = value
+            mlstCompanyComboData = value
         End Set
     End Property
 
     Public Property CompanyRadioData() As List(Of InputInfo)
         Get
-            Return mdicCompanyRadioData
+            Return mlstCompanyRadioData
         End Get
         Set(ByVal value As List(Of InputInfo))
-            mdicCompanyRadioData = value
+            mlstCompanyRadioData = value
         End Set
     End Property
 #End Region
@@ -212,28 +212,28 @@ Public Class clsAffiliateDef
 #Region "common"
     Public Property CommonTextData() As List(Of InputInfo)
         Get
-            Return mdicCommonTextData
+            Return mlstCommonTextData
         End Get
         Set(ByVal value As List(Of InputInfo))
-            mdicCommonTextData = value
+            mlstCommonTextData = value
         End Set
     End Property
 
     Public Property CommonComboData() As List(Of InputInfo)
         Get
-            Return mdicCommonComboData
+            Return mlstCommonComboData
         End Get
         Set(ByVal value As List(Of InputInfo))
-            mdicCommonComboData = value
+            mlstCommonComboData = value
         End Set
     End Property
 
     Public Property CommonRadioData() As List(Of InputInfo)
         Get
-            Return mdicCommonRadioData
+            Return mlstCommonRadioData
         End Get
         Set(ByVal value As List(Of InputInfo))
-            mdicCommonRadioData = value
+            mlstCommonRadioData = value
         End Set
     End Property
 #End Region

@@ -6,10 +6,10 @@ Option Strict On
 ''' </summary>
 Public Class clsAffiliateDefList
 
-    Private mDicSiteInfo As New List(Of clsAffiliateDef)
+    Private mlstSiteInfo As New List(Of clsAffiliateDef)
 
     Public Sub SetAffiliateDef(ByVal pAffiliateDef As clsAffiliateDef)
-        mDicSiteInfo.Add(pAffiliateDef)
+        mlstSiteInfo.Add(pAffiliateDef)
     End Sub
 
     ''' <summary>
@@ -19,11 +19,11 @@ Public Class clsAffiliateDefList
     Public Function CreateNewDef() As clsAffiliateDef
         Dim DefInfo As New clsAffiliateDef
         SetAffiliateDef(DefInfo)
-        Return mDicSiteInfo(mDicSiteInfo.Count - 1)
+        Return mlstSiteInfo(mlstSiteInfo.Count - 1)
     End Function
 
     Public Function GetAffiliateDef(ByVal pUrl As String) As clsAffiliateDef
-        For Each pDef As clsAffiliateDef In mDicSiteInfo
+        For Each pDef As clsAffiliateDef In mlstSiteInfo
 
             ' A definition matches when its key text is found inside the address; a Nothing
             ' address throws here.
@@ -39,10 +39,10 @@ Public Class clsAffiliateDefList
 
     Public Property SiteInfos() As List(Of clsAffiliateDef)
         Get
-            Return Me.mDicSiteInfo
+            Return Me.mlstSiteInfo
         End Get
         Set(ByVal value As List(Of clsAffiliateDef))
-            Me.mDicSiteInfo = value
+            Me.mlstSiteInfo = value
         End Set
     End Property
 
@@ -51,8 +51,8 @@ Public Class clsAffiliateDefList
         Dim strUrl As String = Nothing
 
         ' An index past the end gives Nothing instead of throwing.
-        If mDicSiteInfo.Count > pIndex Then
-            strUrl = mDicSiteInfo(pIndex).SiteURL
+        If mlstSiteInfo.Count > pIndex Then
+            strUrl = mlstSiteInfo(pIndex).SiteURL
         End If
 
         Return strUrl
