@@ -5,14 +5,14 @@
 Public Class clsUserInfo
 
 
-    Private mintUserType As String
+    Private mintUserType As Integer
     Private mstrCompanyName As String
     Private mstrCompanyKana As String
     Private mstrFirstName As String
     Private mstrLastName As String
     Private mstrFirstKana As String
     Private mstrLastKana As String
-    Private mintSex As String
+    Private mintSex As Integer
     Private mintBirth_Year As Integer
     Private mintBirth_Month As Integer
     Private mintBirth_Day As Integer
@@ -88,10 +88,10 @@ Public Class clsUserInfo
 
     Public Property UserType() As Integer
         Get
-            Return CInt(mintUserType)
+            Return mintUserType
         End Get
         Set(ByVal value As Integer)
-            mintUserType = CStr(value)
+            mintUserType = value
         End Set
     End Property
 
@@ -160,10 +160,10 @@ Public Class clsUserInfo
 
     Public Property Sex() As Integer
         Get
-            Return CInt(mintSex)
+            Return mintSex
         End Get
         Set(ByVal value As Integer)
-            mintSex = CStr(value)
+            mintSex = value
         End Set
     End Property
 
@@ -684,9 +684,6 @@ Public Class clsUserInfo
         End Get
     End Property
 
-    ''' <summary>
-    ''' The stored string is converted to a number before adding, so "1" gives 2.
-    ''' </summary>
     Public ReadOnly Property SexPlusOne() As Integer
         Get
             Return mintSex + 1
