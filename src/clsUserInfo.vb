@@ -464,7 +464,7 @@ Public Class clsUserInfo
 
     Public ReadOnly Property UserTypeReverse() As Integer
         Get
-            If mintUserType = 0 Then
+            If mintUserType = eUserType.PersonUser Then
                 Return 1
             Else
                 Return 0
