@@ -23,7 +23,7 @@ Partial Class frmMain
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnSetUserInfo = New System.Windows.Forms.Button()
         Me.btnDispHP = New System.Windows.Forms.Button()
         Me.cmbAFData = New System.Windows.Forms.ComboBox()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
@@ -36,14 +36,14 @@ Partial Class frmMain
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
-        'Button1
+        'btnSetUserInfo
         '
-        Me.Button1.Location = New System.Drawing.Point(12, 89)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(291, 27)
-        Me.Button1.TabIndex = 0
-        Me.Button1.Text = "登録情報を入力"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnSetUserInfo.Location = New System.Drawing.Point(12, 89)
+        Me.btnSetUserInfo.Name = "btnSetUserInfo"
+        Me.btnSetUserInfo.Size = New System.Drawing.Size(291, 27)
+        Me.btnSetUserInfo.TabIndex = 0
+        Me.btnSetUserInfo.Text = "登録情報を入力"
+        Me.btnSetUserInfo.UseVisualStyleBackColor = True
         '
         'btnDispHP
         '
@@ -117,7 +117,7 @@ Partial Class frmMain
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(313, 125)
         Me.Controls.Add(Me.GroupBox1)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnSetUserInfo)
         Me.Controls.Add(Me.MenuStrip1)
         Me.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -133,7 +133,7 @@ Partial Class frmMain
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnSetUserInfo As System.Windows.Forms.Button
     Friend WithEvents btnDispHP As System.Windows.Forms.Button
     Friend WithEvents cmbAFData As System.Windows.Forms.ComboBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox

@@ -6,7 +6,7 @@ Public Class frmMain
 
   End Sub
 
-  Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+  Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetUserInfo.Click
     SetUserInfo()
   End Sub
 

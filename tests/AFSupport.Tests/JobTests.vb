@@ -166,9 +166,9 @@ Public Class JobTests
             f.btnDispHP.PerformClick()
             Try
                 Console.SetOut(out)
-                f.Button1.PerformClick()
+                f.btnSetUserInfo.PerformClick()
                 g_clsUI.UserType = 1
-                f.Button1.PerformClick()
+                f.btnSetUserInfo.PerformClick()
             Finally
                 Console.SetOut(stdout)
             End Try
